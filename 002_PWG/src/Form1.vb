@@ -315,8 +315,8 @@ Public Class Form1
 
   Private Function GetNamesFromText(Input As String) As List(Of CredentialClass)
     Dim Res As New List(Of CredentialClass)
-    ' Splits on CR only, so the LF stays at the start of the next line and is removed by Trim.
-    Dim Lines() As String = Input.Split(CChar(vbCr))
+    ' Splits on CR and LF, so no LF is left at the start of a line to stand before a leading TAB.
+    Dim Lines() As String = Input.Split(CChar(vbCr), CChar(vbLf))
 
     For Each Line As String In Lines
       ' RemoveEmptyEntries means a leading TAB does not hide the name; the first non-empty column
