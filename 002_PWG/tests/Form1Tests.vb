@@ -53,13 +53,15 @@ Public Class Form1Tests
   <Fact>
   Public Sub GenerateDrawsFromTheChosenSet()
     Using F As Form1 = Shown()
-      For Each PW As String In {Generate(F, F.ASCIIDigitUI), Generate(F, F.ASCIIAllUI), Generate(F, F.PictUI)}
-        Dim CPs As List(Of Integer) = CodePoints(PW)
+      Dim Sets As New Dictionary(Of RadioButton, Func(Of Integer, Boolean)) From {
+        {F.ASCIIDigitUI, Function(CP) CP >= AscW("0") AndAlso CP <= AscW("9")},
+        {F.ASCIIAllUI, Function(CP) CP > AscW(" ") AndAlso CP < &H7F},
+        {F.PictUI, Function(CP) CP >= &H1F600 AndAlso CP <= &H1F644}}
+      For Each S As KeyValuePair(Of RadioButton, Func(Of Integer, Boolean)) In Sets
+        Dim CPs As List(Of Integer) = CodePoints(Generate(F, S.Key))
         Assert.InRange(CPs.Count, CInt(F.MinUI.Value), CInt(F.MaxUI.Value))
+        Assert.All(CPs, Sub(CP) Assert.True(S.Value(CP)))
       Next
-      Assert.Matches("^[0-9]+$", Generate(F, F.ASCIIDigitUI))
-      Assert.Matches("^[!-~]+$", Generate(F, F.ASCIIAllUI))
-      Assert.All(CodePoints(Generate(F, F.PictUI)), Sub(CP) Assert.InRange(CP, &H1F600, &H1F644))
     End Using
   End Sub
 
