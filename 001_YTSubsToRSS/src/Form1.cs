@@ -2,7 +2,9 @@ using System;
 using System.Collections.Generic;
 using System.Drawing;
 using System.IO;
+using System.Linq;
 using System.Text;
+using System.Text.RegularExpressions;
 using System.Windows.Forms;
 using System.Xml;
 
@@ -124,10 +126,11 @@ namespace YTSubsToRSS
                     // Row counts every physical line read, header and blank lines included, so
                     // reported numbers match the file as opened.
                     Row++;
-                    // Splitting on every comma without quote handling means a name containing a
-                    // comma is cut at its first comma, and empty fields vanish, shifting later
-                    // columns left.
-                    string[] Values = Line.Split(new char[] { ',' }, StringSplitOptions.RemoveEmptyEntries);
+                    // Splitting on commas outside double quotes keeps a quoted name containing a
+                    // comma whole, without its quotes and with doubled quotes made single; empty
+                    // fields vanish, shifting later columns left.
+                    string[] Values = Regex.Matches(Line, "\"((?:[^\"]|\"\")*)\"|[^,]+").Cast<Match>()
+                        .Select(M => M.Groups[1].Success ? M.Groups[1].Value.Replace("\"\"", "\"") : M.Value).ToArray();
                     // Three fields are needed: channel id, channel URL and title. Shorter lines,
                     // including a blank line, fall through to the skip report.
                     if (Values.Length > 2)

@@ -67,20 +67,20 @@ Public Class Form1
 
     For I As Integer = &H0 To &HD7FF
       Dim C As String = Char.ConvertFromUtf32(I)
-      If Char.IsLetterOrDigit(C) OrElse Char.IsNumber(C) Then CharsUniLetterDigit.Add(C)
+      If Char.IsLetterOrDigit(C, 0) OrElse Char.IsNumber(C, 0) Then CharsUniLetterDigit.Add(C)
     Next
     For I As Integer = &HF900 To &H3347F
       Dim C As String = Char.ConvertFromUtf32(I)
-      If Char.IsLetterOrDigit(C) OrElse Char.IsNumber(C) Then CharsUniLetterDigit.Add(C)
+      If Char.IsLetterOrDigit(C, 0) OrElse Char.IsNumber(C, 0) Then CharsUniLetterDigit.Add(C)
     Next
 
     For I As Integer = &H0 To &HD7FF
       Dim C As String = Char.ConvertFromUtf32(I)
-      If Char.IsSymbol(C) Then CharsUniSymbols.Add(C)
+      If Char.IsSymbol(C, 0) Then CharsUniSymbols.Add(C)
     Next
     For I As Integer = &HF900 To &H3347F
       Dim C As String = Char.ConvertFromUtf32(I)
-      If Char.IsSymbol(C) Then CharsUniSymbols.Add(C)
+      If Char.IsSymbol(C, 0) Then CharsUniSymbols.Add(C)
     Next
 
     'Picts
@@ -164,10 +164,10 @@ Public Class Form1
     Dim B(3) As Byte
     RG.GetBytes(B)
 
-    ' Scales a 32-bit random value to the range 0..High by its fraction of UInt32.MaxValue; with
-    ' High = 9, a draw of half the maximum gives 0.5 * 10 = 5. Decimal keeps the product from
-    ' overflowing UInt32 arithmetic.
-    Return CUInt(Decimal.Truncate((CDec(BitConverter.ToUInt32(B, 0)) / CDec(UInt32.MaxValue)) * (CDec(High) + 1)))
+    ' Scales a 32-bit random value to the range 0..High by its fraction of 2^32, so even the
+    ' maximum draw stays below High + 1; with High = 9, a draw of half of 2^32 gives 0.5 * 10 = 5.
+    ' Decimal keeps the product from overflowing UInt32 arithmetic.
+    Return CUInt(Decimal.Truncate((CDec(BitConverter.ToUInt32(B, 0)) / (CDec(UInt32.MaxValue) + 1)) * (CDec(High) + 1)))
   End Function
 
   Private Function GetPW(ByVal CharList As List(Of String), MinLength As Integer, MaxLength As Integer) As String
