@@ -120,7 +120,7 @@ Public Class Form1
   End Sub
 
   Private Function IsLDS(C As String) As Boolean
-    Return CInt(hGetCategory(C)) > 1
+    Return hGetCategory(C) > CatEnum.Separator
   End Function
 
   Private Function IsCJK(C As Integer) As Boolean
@@ -323,9 +323,7 @@ Public Class Form1
       ' is used.
       Dim Cols() As String = Line.Split({vbTab}, StringSplitOptions.RemoveEmptyEntries)
       If Cols.Length > 0 AndAlso Cols(0).Trim.Length > 0 Then
-        Dim C As CredentialClass = New CredentialClass(Cols(0).Trim)
-
-        Res.Add(C)
+        Res.Add(New CredentialClass(Cols(0).Trim))
       End If
     Next
 
