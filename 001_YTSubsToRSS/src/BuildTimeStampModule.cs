@@ -4,7 +4,7 @@ namespace YTSubsToRSS
 {
     internal static class BuildTimeStampModule
     {
-        public const string GetBuildInfo = "Release build: 2026-09-08";
+        public const string BuildInfo = "Release build: 2026-09-08";
 
         /// <summary>
         /// Returns a fixed value counted in ticks, unaffected by when the code runs.

@@ -46,7 +46,7 @@ namespace YTSubsToRSS
 
             hFileSystem.SetStartMenuLinkLazyCat(true, true);
 
-            this.ResultUI.Text = BuildTimeStampModule.GetBuildInfo;
+            this.ResultUI.Text = BuildTimeStampModule.BuildInfo;
         }
 
         private void GoUI_Click(object sender, System.EventArgs e)
